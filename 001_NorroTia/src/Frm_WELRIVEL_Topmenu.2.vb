@@ -97,7 +97,7 @@ Partial Public Class Frm_WELRIVEL_Topmenu
     ''' Prints every morning question and, unlike a single pattern, also writes the answer CSV with
     ''' the same encoding.
     ''' </summary>
-    Private Sub Btn_ALL_AM_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_ALL_AM_Click(sender As System.Object, e As System.EventArgs) Handles Btn_ALL_AM.Click
         Dim curDir = System.IO.Directory.CreateDirectory(".\play")
 
         Dim resdata As resPrintdata
@@ -122,7 +122,7 @@ Partial Public Class Frm_WELRIVEL_Topmenu
         System.Diagnostics.Process.Start(".\play\ExamQuestionsAM.html")
     End Sub
 
-    Private Sub Btn_ALL_AM2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_ALL_AM2_Click(sender As System.Object, e As System.EventArgs) Handles Btn_ALL_AM2.Click
         Dim curDir = System.IO.Directory.CreateDirectory(".\play")
 
         Dim resdata As resPrintdata

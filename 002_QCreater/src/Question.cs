@@ -161,7 +161,11 @@ namespace QCreater
         ST = 0x9,
         SA = 0xA,
         NW = 0xB,
-        SM = 0xC
+        SM = 0xC,
+        /// <summary>
+        /// What a pattern's level entry leaves in typeExam: select by level, not by exam.
+        /// </summary>
+        ALL = 0x0
     } 
     public enum TypeExamBOKI
     {
@@ -175,7 +179,11 @@ namespace QCreater
         ZS1,
         ZS2,
         ZS3,
-        OG2
+        OG2,
+        /// <summary>
+        /// What PatternBoki.GetPattern leaves in typeExam for a level entry: select by level.
+        /// </summary>
+        NLA = 0
     } 
     public enum TypeTime
     {
