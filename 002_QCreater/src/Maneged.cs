@@ -151,7 +151,7 @@ namespace QCreater {
             }
             buff.AddRange("<br>\n".ToArray());
             // Adds the closing break unless the last table already ended with one.
-            if(tan%3<2){
+            if(tan%3!=0){
                 buff.AddRange("<hr class=\"pagebreak\">\n".ToArray());
             }
             tan = 0;
@@ -841,7 +841,8 @@ namespace QCreater {
         }
 
         /// <summary>
-        /// Each replacement is repeated until the before text no longer occurs.
+        /// Each replacement is repeated until the before text no longer occurs, or done once when
+        /// the after text itself holds the before text.
         /// </summary>
         private void replaceTag(ref string htmlsource) {
             if (htmlsource == null) return;
@@ -850,6 +851,7 @@ namespace QCreater {
                     int index = htmlsource.IndexOf(tagrep[j].before);
                     if (index != -1) {
                         htmlsource = htmlsource.Replace(tagrep[j].before, tagrep[j].after);
+                        if (tagrep[j].after.Contains(tagrep[j].before)) break;
                     } else {
                         break;
                     }

@@ -242,7 +242,9 @@ namespace QCreater
             {
                 // Picks a fresh replacement for every tag before each question, so different
                 // questions can get different wording. Body and BodyComment share the same choice,
-                // so the explanation matches the question text.
+                // so the explanation matches the question text. The replacement goes into a copy,
+                // so the loaded question keeps its tags for later draws.
+                resq[n] = new QuestionSiwake() { Info = resq[n].Info, Body = resq[n].Body, BodyComment = resq[n].BodyComment, Answer = resq[n].Answer };
                 setTag();
                 replaceTag(ref resq[n].Body);
                 replaceTag(ref resq[n].BodyComment);
@@ -281,10 +283,13 @@ namespace QCreater
 
             for (int i = 0; i < tagrep.Length; i++)
             {
-                // Replacement continues until no occurrence of before remains in the text.
+                // Replacement continues until no occurrence of before remains in the text, or
+                // stops after one pass when the chosen replacement itself holds before.
                 while (htmlsource.IndexOf(tagrep[i].before) != -1)
                 {
                     htmlsource = htmlsource.Replace(tagrep[i].before, tagrep[i].enter);
+                    if (tagrep[i].enter.Contains(tagrep[i].before))
+                        break;
                 }
             }
         }
@@ -580,14 +585,14 @@ namespace QCreater
                         textq.AddRange("<hr class=\"pagebreak\">\n");
                 }
                 textq.AddRange("<br>\n");
-                // The pagebreak from inside the loop is added only when il1 % 3 == 2. This adds
-                // the closing break in the other cases, so the explanations start on a new page
-                // either way.
-                if (il1 % 3 < 2)
+                // il1 now counts the tables, so the last one ended with a break when il1 % 3 == 0.
+                // This adds the closing break in the other cases, so the explanations start on a
+                // new page either way.
+                if (il1 % 3 != 0)
                     textq.AddRange("<hr class=\"pagebreak\">\n");
             }
-
-            textq.AddRange("<hr class=\"pagebreak\">\n");
+            else
+                textq.AddRange("<hr class=\"pagebreak\">\n");
 
             // 解説の印字を増設します
             for (int i = 0; i < q.Length; i++)

@@ -61,7 +61,7 @@ public class ManegedBokiTests
         Assert.Equal(new[] { 2 }, m.GetPlayQuestionOfPatternAM(2).Select(q => q.Info.SNum));
         Assert.Single(m.GetPlayQuestionOfPatternAM(3));
         Assert.Equal("解答例\n", m.GetPlayQuestionOfPatternPM(4).Single().Answer_2);
-        Assert.Matches("^(東京商店|大阪商店)から仕入れた。\n$", m.qdata.Single(q => q.Info.SNum == 1).Body);
+        Assert.Matches("^(東京商店|大阪商店)から仕入れた。\n$", m.GetPlayQuestionOfPatternAM(0)[0].Body);
     }
 
     [Fact]
