@@ -25,10 +25,10 @@ Public Class Frm_BOKI_Topmenu
         Next
     End Sub
 
-    Private Sub Btn_1_Click(ByVal i As Integer) Handles buttons.Click
+    Private Sub Btn_Click(ByVal i As Integer) Handles buttons.Click
         Dim btn = buttons.Btns(i)
         ' Relative paths resolve against the current working directory.
-        Dim dir As IO.DirectoryInfo = IO.Directory.CreateDirectory(".\play")
+        IO.Directory.CreateDirectory(".\play")
 
 
         ' A pattern that is neither AM nor PM writes and opens nothing.

@@ -20,7 +20,7 @@ Partial Public Class Frm_WELRIVEL_Topmenu
         End If
     End Sub
 
-    Private Sub Frm_Topmenu_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WELRIVEL_Topmenu_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' The test-mode tab is detached at load, so only the Shift+Alt+T handler can bring it
         ' back.
         Tab_Control.TabPages.Remove(TabPage5)
@@ -45,7 +45,7 @@ Partial Public Class Frm_WELRIVEL_Topmenu
         Dim btn_ As Button = buttons.Btns(i)
         ' CreateDirectory does nothing if .\play already exists, but the folder must exist before
         ' the StreamWriter opens a file in it.
-        Dim curDir = System.IO.Directory.CreateDirectory(".\play")
+        System.IO.Directory.CreateDirectory(".\play")
 
         If mdata.pattern(btn_.Tag).TTime = TypeTime.AM Then
 
@@ -98,7 +98,7 @@ Partial Public Class Frm_WELRIVEL_Topmenu
     ''' the same encoding.
     ''' </summary>
     Private Sub Btn_ALL_AM_Click(sender As System.Object, e As System.EventArgs) Handles Btn_ALL_AM.Click
-        Dim curDir = System.IO.Directory.CreateDirectory(".\play")
+        System.IO.Directory.CreateDirectory(".\play")
 
         Dim resdata As resPrintdata
         Dim pquest As PlayQuestion()
@@ -123,7 +123,7 @@ Partial Public Class Frm_WELRIVEL_Topmenu
     End Sub
 
     Private Sub Btn_ALL_AM2_Click(sender As System.Object, e As System.EventArgs) Handles Btn_ALL_AM2.Click
-        Dim curDir = System.IO.Directory.CreateDirectory(".\play")
+        System.IO.Directory.CreateDirectory(".\play")
 
         Dim resdata As resPrintdata
         Dim pquest As PlayQuestion()
