@@ -23,22 +23,21 @@ namespace QCreater
             string[] lines = File.ReadAllLines(folderpath + @"tagreplace2.txt", enc);
             int m;
 
-            TagReplaceBoki Bokimon = new TagReplaceBoki();
-            List<TagReplaceBoki> Bokimon2 = new List<TagReplaceBoki>();
+            TagReplaceBoki rule;
+            List<TagReplaceBoki> rules = new List<TagReplaceBoki>();
             for (int i = 0; i < lines.Length; i++)
             {
                 // Only the first space splits, so "a b,c d" gives before "a" and after ["b", "c
                 // d"].
                 m = lines[i].IndexOf(' ');
                 if (m < 0) continue;
-                Bokimon = new TagReplaceBoki();
-                Bokimon.before = lines[i].Substring(0, m);
-                string t = lines[i].Substring(m + 1);
+                rule = new TagReplaceBoki();
+                rule.before = lines[i].Substring(0, m);
                 // An empty remainder yields one empty tag.
-                Bokimon.after = t.Split(',');
-                Bokimon2.Add(Bokimon);
+                rule.after = lines[i].Substring(m + 1).Split(',');
+                rules.Add(rule);
             }
-            return Bokimon2.ToArray();
+            return rules.ToArray();
         }
     }
 }
