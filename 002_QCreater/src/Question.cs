@@ -6,7 +6,7 @@ namespace QCreater
     [Serializable]
     public class Question
     {
-        public QCreater.INFO Info;
+        public INFO Info;
         public string Body;
         public string[] Answer;
         public int[] WidthAnaser;
